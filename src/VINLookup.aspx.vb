@@ -1,0 +1,195 @@
+Option Explicit On
+Imports System.Web
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+
+Public Class VINLookup
+    Inherits System.Web.UI.Page
+    Dim rtwvin As String = String.Empty
+    Dim rtwvinOK As Boolean = False
+
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        SetInputVariables()
+        Dim displayString As String = String.Empty
+        Dim tRow As TableRow = New TableRow()
+        Dim tCell As TableCell = New TableCell
+        Dim strClassName As String = "commonClass"
+        Dim selectVINString As String
+        ' When no usable VIN was posted, no row is added and the page shows nothing.
+        If rtwvinOK Then
+            tRow.CssClass = "breakRow"
+            displayString = "<table class='table'>"
+            displayString = displayString + "<tr bgcolor='#cccccc'>"
+            ' The main toggle expands every element with class subTable, so all claim tables start
+            ' hidden until it is clicked.
+            displayString = displayString + "<td valign='top' colspan='8'  style='padding:10'><span id='mainTable' class='btn btn-info glyphicon glyphicon-plus' role='button' data-toggle='collapse' data-target='.subTable' onclick='updateIcon(this.id)'></span><strong>&nbsp;&nbsp;&nbsp; Results for VIN  " + rtwvin + "</strong></td>"
+            displayString = displayString + "</tr>"
+            displayString = displayString + "<tr class='collapse TopTr'>"
+            Dim dalvatiaVinResults As DALVATIA.RepairOrderHistory.SoltatoWmsWarrantyClaimResponseType()
+            Dim DalvatiaVinClient As New DALVATIA.RepairOrderHistory.RepairOrderClient
+            Dim DalvatiaVinRequest As New DALVATIA.RepairOrderHistory.RepairOrderRequest
+            dalvatiaVinResults = Nothing
+            DalvatiaVinRequest.VIN = rtwvin
+            '****************** DALVATIA VIN History Web Service Test Begin ***********************
+            Try
+                ' Any failure here is caught and leaves dalvatiaVinResults as Nothing, which is then
+                ' shown as "No repair information found".
+                DalvatiaVinClient.Open()
+                ' ServicePointManager is process-wide, so this setting affects every later
+                ' outbound connection in the application.
+                System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
+                dalvatiaVinResults = DalvatiaVinClient.getRepairOrderHistory(DalvatiaVinRequest)
+                DalvatiaVinClient.Close()
+            Catch ex As Exception
+                Dim strErrMsg As String = ex.Message
+            End Try
+            '****************** DALVATIA VINHistory Web Service Test End  ***********************
+            If rtwvinOK Then
+                If dalvatiaVinResults IsNot Nothing Then
+                    If dalvatiaVinResults.Length > 0 Then
+                        Dim index As Integer = 0
+                        Dim index_2 As Integer = 0
+                        For index = 0 To dalvatiaVinResults.Length - 1
+                            ' Each of these fields must be present in the claim; a missing element
+                            ' leaves Nothing, and ToString then throws outside the Try.
+                            Dim claimNum As String = dalvatiaVinResults(index).ClaimNumber.ToString()
+                            Dim faileddate As String = dalvatiaVinResults(index).FailureDate.ToString()
+                            Dim failedmileage As String = dalvatiaVinResults(index).FailedMileage.ToString()
+                            Dim rtwvinclaimDtlClaimNum As String = dalvatiaVinResults(index).ClaimNumber.ToString()
+                            Dim rtwvinServiceProvider As String = dalvatiaVinResults(index).ServiceProvider.ToString()
+                            Dim rtwvinRepairOrder As String = dalvatiaVinResults(index).RepairOrder.ToString()
+                            Dim rtwvinSerialClutchNum As String = dalvatiaVinResults(index).SerialClutchBuildDateCode.ToString()
+                            Dim rtwvinClutchInstallationNum As String = dalvatiaVinResults(index).ModelClutchInstallation.ToString()
+                            Dim ClaimDetailsList As New List(Of DALVATIA.RepairOrderHistory.EntpWarWarrantyClaimPartClone)
+                            ' The name grows on each pass: "commonClass0", "commonClass01",
+                            ' "commonClass012". This keeps every claim's part-row class distinct,
+                            ' so each toggle opens only its own parts.
+                            strClassName = strClassName + index_2.ToString()
+                            ' Used as the span id, which updateIcon receives to switch that
+                            ' button's icon.
+                            selectVINString = index_2.ToString()
+                            displayString = displayString + "<table  class='table table-bordered subTable collapse' style='border:0'>"
+                            displayString = displayString + "<tr class= 'accordion'>"
+                            displayString = displayString + "<td></td><br/>"
+                            displayString = displayString + "<td><strong> Fail/Repair Date </strong> </td><br/>"
+                            displayString = displayString + "<td><strong> Failed Mileage </strong></td>"
+                            displayString = displayString + "<td><strong>Claim#</strong></td>"
+                            displayString = displayString + "<td><strong>Service Provider</strong></td>"
+                            displayString = displayString + "<td><strong>Repair Order#</strong></td>"
+                            displayString = displayString + "<td><strong>Serial#/Clutch Build Date Code</strong></td>"
+                            displayString = displayString + "<td><strong>Model#/ Clutch Installation#</strong></td>"
+                            displayString = displayString + "</tr>"
+                            displayString = displayString + "<tr>"
+                            displayString = displayString + "<td><span id='" + selectVINString + "' class='btn btn-info glyphicon glyphicon-plus' role='button' data-toggle='collapse' data-parent='.accordion' data-target='." + strClassName + "' onclick='updateIcon(this.id)'></span></td>"
+                            displayString = displayString + "<td>" + FormatDateTime(faileddate, DateFormat.ShortDate) + "</td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(failedmileage) + " </td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinclaimDtlClaimNum) + "</td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinServiceProvider) + "</td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinRepairOrder) + "</td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinSerialClutchNum) + "</td>"
+                            displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinClutchInstallationNum) + "</td>"
+                            displayString = displayString + "</tr>"
+                            displayString = displayString + "</table>"
+                            displayString = displayString + "<table Class='table table-bordered subTable' style='border:0'>"
+                            displayString = displayString + "<tr class='collapse " + strClassName + " '>"
+                            displayString = displayString + "<td><strong>Repair Parts#<strong></td><br/>"
+                            displayString = displayString + "<td><strong>Repair Part Names</strong></td>"
+                            displayString = displayString + "</tr>"
+                            ' With no parts list, or an empty one, the parts table keeps only its
+                            ' header row.
+                            If dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone IsNot Nothing AndAlso dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone.Length > 0 Then
+                                Dim index_3 As Integer = 0
+                                Dim index_4 As Integer = 0
+                                index_3 = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone.Length
+                                If index_3 = 0 Then
+                                    displayString = displayString + "<tr><td colspan='2'> No repair information found </td></tr>"
+                                Else
+                                    For index_4 = 0 To index_3 - 1
+                                        Dim rtwvinlinepartname As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(index_4).PartName.ToString()
+                                        Dim rtwvinlinepartdescription As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(index_4).EntpPartDescription.ToString()
+                                        displayString = displayString + "<tr class='collapse " + strClassName + " '>"
+                                        displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinlinepartname) + "</td>"
+                                        displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinlinepartdescription) + "</td>"
+                                        displayString = displayString + "</tr>"
+                                    Next
+                                End If
+                            End If
+                            displayString = displayString + "</table>"
+                            index_2 += 1
+                        Next
+                    Else
+                        ' Both empty cases carry subTable collapse, so the message is visible only
+                        ' after the main toggle is expanded.
+                        displayString = displayString + "<tr><td colspan='2' class='subTable collapse'><strong> No repair information found <strong></td></tr>"
+                    End If
+                Else
+                    displayString = displayString + "<tr><td colspan='2' class='subTable collapse'> <strong> No repair information found <strong> </td></tr>"
+                End If
+            End If
+            ' Closes the row and table opened before the service call.
+            displayString = displayString + "</tr>"
+            displayString = displayString + "</table>"
+            tCell.Controls.Add(New LiteralControl(displayString))
+            tRow.Cells.Add(tCell)
+            Table1.Rows.Add(tRow)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Removes each listed token in turn; for example "AB#12;3" becomes "AB123". Hyphens and inner
+    ''' spaces are kept, and "%20" is removed before a lone "%".
+    ''' </summary>
+    Function StripSpecialChar(ByVal inFileName As String)
+        Dim strTemp As String, strTemp2 As String
+        Dim str1(26) As String, inti As Integer
+        str1(0) = "%20"
+        str1(1) = "%"
+        str1(2) = ";"
+        str1(3) = "#"
+        str1(4) = "+"
+        str1(5) = "("
+        str1(6) = ")"
+        str1(7) = "&"
+        str1(8) = "$"
+        str1(9) = "@"
+        str1(10) = "!"
+        str1(11) = "*"
+        str1(12) = "<"
+        str1(13) = ">"
+        str1(14) = "?"
+        str1(15) = "/"
+        str1(16) = "|"
+        str1(17) = "\"
+        str1(18) = ","
+        str1(19) = "'"
+        str1(20) = ":"
+        str1(21) = "%2B"
+        str1(22) = "%22"
+        str1(23) = "%27"
+        str1(24) = "%7E"
+        str1(25) = "%60"
+        str1(26) = "^"
+
+        strTemp = inFileName
+        For inti = 0 To 26
+            strTemp2 = Replace(strTemp, str1(inti), "")
+            strTemp = strTemp2
+        Next
+        Return strTemp
+    End Function
+    Sub SetInputVariables()
+        If (Not IsNothing(Request.Form("vin"))) Then
+            If (Request.Form("vin").ToString.Length > 0) Then
+                ' The value is uppercased and trimmed before stripping, so characters are removed
+                ' after the trim.
+                rtwvin = StripSpecialChar(Request.Form("vin").ToUpper.Trim)
+            End If
+        End If
+        ' A value made only of stripped characters, such as "###", ends up empty and leaves
+        ' rtwvinOK False.
+        If Len(rtwvin) > 0 Then
+            rtwvinOK = True
+        End If
+    End Sub
+
+
+End Class
