@@ -32,7 +32,7 @@ stop_stubs() {
 start() {
     stop
     build
-    mkdir -p "$RUN/mail"
+    rm -rf "$RUN/mail"
     start_stubs
     /usr/bin/python3 -m aiosmtpd -n -l "127.0.0.1:$SMTP_PORT" -c aiosmtpd.handlers.Mailbox "$RUN/mail" > "$RUN/smtp.log" 2>&1 &
     echo $! > "$RUN/smtp.pid"

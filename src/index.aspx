@@ -22,7 +22,7 @@
             </div>
             <table>
                 <tr>
-                    <td><asp:Image ID="Image1" runat="server" AlternateText="DALVATIA" /></td>
+                    <td><asp:Image ID="Image1" runat="server" ImageUrl="~/images/Logo.png" AlternateText="DALVATIA" /></td>
                     <td style="text-align: center; font-size: 20px;"><asp:Label ID="lblReportName" runat="server" Text="Claim Confirmation" Font-Bold="true" /></td>
                 </tr>
             </table>

@@ -277,16 +277,16 @@ Partial Class _Default
                 Dim partsReceived As String = String.Empty
                 ' A claim in status "RT MERGED" reads its orders from the merged-claim lists;
                 ' every other status uses the regular order lists. Both paths look only at the
-                ' first shipment of the order at the record's position.
+                ' first shipment of the claim's first order.
                 If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() = "RT MERGED" Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim.Length > 0 Then
-                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryShipmentMergedClaim.Length > 0 Then
-                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryShipmentMergedClaim(0).ShipmentDate IsNot Nothing Then
-                                partsReceived = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).PartsReceived.ToUpper()
+                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryShipmentMergedClaim.Length > 0 Then
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryShipmentMergedClaim(0).ShipmentDate IsNot Nothing Then
+                                partsReceived = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).PartsReceived.ToUpper()
                                 If partsReceived = "YES" Then
                                     ' Yields "YES" followed by the first shipment date. Any other
                                     ' PartsReceived value is shown upper-cased, without a date.
-                                    partsReceived = partsReceived + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryShipmentMergedClaim(0).ShipmentDate.ToString()
+                                    partsReceived = partsReceived + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryShipmentMergedClaim(0).ShipmentDate.ToString()
                                 End If
                                 ' In the merged path the label is set only when a shipment date
                                 ' exists. In the regular path below, it is set even when the date
@@ -297,11 +297,11 @@ Partial Class _Default
                     End If
                 Else
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders.Length > 0 Then
-                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryShipment.Length > 0 Then
-                            If Not objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryShipment(0).ShipmentDate.ToString() = String.Empty Then
-                                partsReceived = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).PartsReceived.ToUpper()
+                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryShipment.Length > 0 Then
+                            If Not objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryShipment(0).ShipmentDate.ToString() = String.Empty Then
+                                partsReceived = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).PartsReceived.ToUpper()
                                 If partsReceived = "YES" Then
-                                    partsReceived = partsReceived + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryShipment(0).ShipmentDate.ToString()
+                                    partsReceived = partsReceived + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryShipment(0).ShipmentDate.ToString()
                                 End If
                             End If
                             lblPartsReceivedValue.Text = partsReceived
@@ -323,13 +323,13 @@ Partial Class _Default
                 Dim partstestedInspected As String = String.Empty
                 If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() = "RT MERGED" Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim.Length > 0 Then
-                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim.Length > 0 Then
-                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate IsNot Nothing Then
+                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim.Length > 0 Then
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate IsNot Nothing Then
                                 ' The tested/inspected text reuses the order's PartsReceived flag
                                 ' and appends the first line item's inspected date.
-                                partstestedInspected = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).PartsReceived.ToUpper()
+                                partstestedInspected = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).PartsReceived.ToUpper()
                                 If partstestedInspected = "YES" Then
-                                    partstestedInspected = partstestedInspected + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate.ToString()
+                                    partstestedInspected = partstestedInspected + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate.ToString()
 
                                 End If
                                 lblPartsTestedInspectedValue.Text = partstestedInspected
@@ -338,11 +338,11 @@ Partial Class _Default
                     End If
                 Else
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders.Length > 0 Then
-                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem.Length > 0 Then
-                            If Not objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem(0).InspectedDate.ToString = String.Empty Then
-                                partstestedInspected = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).PartsReceived.ToUpper()
+                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem.Length > 0 Then
+                            If Not objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem(0).InspectedDate.ToString = String.Empty Then
+                                partstestedInspected = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).PartsReceived.ToUpper()
                                 If partstestedInspected = "YES" Then
-                                    partstestedInspected = partstestedInspected + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem(0).InspectedDate.ToString()
+                                    partstestedInspected = partstestedInspected + " " + objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem(0).InspectedDate.ToString()
 
                                 End If
                             End If
@@ -521,9 +521,8 @@ Partial Class _Default
                         End If
 
 
-                            ' Parts are read from the claim item at the same position as the
-                            ' record.
-                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart IsNot Nothing Then
+                            ' Parts are read from the claim's first claim item.
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart IsNot Nothing Then
                                 Dim PartValue As String = String.Empty
                                 Dim PartDescriptionValue As String = String.Empty
                                 Dim DALVATIAAuthorizedQuantityValue As String = String.Empty
@@ -533,32 +532,32 @@ Partial Class _Default
                                 Dim ReturnValue As String = String.Empty
                                 Dim InspectedDateValue As String = String.Empty
                                 Dim PayWithCoreValue As String = String.Empty
-                                For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart.Length - 1
+                                For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart.Length - 1
                                     ' Each column is a single label with one "<br/>"-separated
                                     ' line per part, so columns line up row by row only while each
                                     ' part adds exactly one line.
-                                    PartValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartName.ToString()) + "<br/>"
-                                    PartDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPPartDescription.ToString()) + "<br/>"
-                                    DALVATIAAuthorizedQuantityValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).Quantity.ToString() + "<br/>"
-                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartPrice.ToString() <> String.Empty Then
-                                        DALVATIAAuthorizedPriceValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartPrice.ToString()), 2).ToString() + "<br/>"
+                                    PartValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartName.ToString()) + "<br/>"
+                                    PartDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPPartDescription.ToString()) + "<br/>"
+                                    DALVATIAAuthorizedQuantityValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).Quantity.ToString() + "<br/>"
+                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartPrice.ToString() <> String.Empty Then
+                                        DALVATIAAuthorizedPriceValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartPrice.ToString()), 2).ToString() + "<br/>"
                                     End If
-                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPNetPriceCalc.ToString() <> String.Empty Then
-                                        DALVATIAAuthorizedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPNetPriceCalc.ToString()), 2).ToString() + "<br/>"
+                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPNetPriceCalc.ToString() <> String.Empty Then
+                                        DALVATIAAuthorizedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).ENTPNetPriceCalc.ToString()), 2).ToString() + "<br/>"
                                     End If
-                                    ApprovedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).AmountApproved.ToString()), 2).ToString() + "<br/>"
-                                    ReturnValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).RMARequiredFlg.ToString()) + "<br/>"
+                                    ApprovedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).AmountApproved.ToString()), 2).ToString() + "<br/>"
+                                    ReturnValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).RMARequiredFlg.ToString()) + "<br/>"
 
                                     If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() = "RT MERGED" Then
-                                        Dim strPartClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartId.ToUpper()
+                                        Dim strPartClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartId.ToUpper()
                                         If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim.Length > 0 Then
                                             Dim blnPartClaimPartIdFound As Boolean = False
-                                            For k As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim.Length - 1
-                                                Dim strOrderClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim(k).RMAPartId.ToUpper()
+                                            For k As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim.Length - 1
+                                                Dim strOrderClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim(k).RMAPartId.ToUpper()
                                                 If strPartClaimPartId = strOrderClaimPartId Then
                                                     blnPartClaimPartIdFound = True
-                                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate IsNot Nothing Then
-                                                        InspectedDateValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(i).ListOfEntpWAROrderEntryLineItemMergedClaim(0).InspectedDate.ToString() + "<br/>"
+                                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim(k).InspectedDate IsNot Nothing Then
+                                                        InspectedDateValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrdersMergedClaim(0).ListOfEntpWAROrderEntryLineItemMergedClaim(k).InspectedDate.ToString() + "<br/>"
                                                     Else
                                                         InspectedDateValue += "<br/>"
                                                     End If
@@ -572,15 +571,15 @@ Partial Class _Default
                                         End If
                                     Else
                                         If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders.Length > 0 Then
-                                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem.Length > 0 Then
-                                                Dim strPartClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartId.ToUpper()
+                                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem.Length > 0 Then
+                                                Dim strPartClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart(j).PartId.ToUpper()
                                                 Dim blnPartClaimPartIdFound As Boolean = False
-                                                For k As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem.Length - 1
-                                                    Dim strOrderClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem(k).RMAPartId.ToUpper()
+                                                For k As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem.Length - 1
+                                                    Dim strOrderClaimPartId As String = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem(k).RMAPartId.ToUpper()
                                                     If strPartClaimPartId = strOrderClaimPartId Then
                                                         blnPartClaimPartIdFound = True
-                                                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem(0).InspectedDate IsNot Nothing Then
-                                                            InspectedDateValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(i).ListOfEntpWAROrderEntryLineItem(k).InspectedDate + "<br/>"
+                                                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem(k).InspectedDate IsNot Nothing Then
+                                                            InspectedDateValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWAROrderEntryOrders(0).ListOfEntpWAROrderEntryLineItem(k).InspectedDate + "<br/>"
                                                         Else
                                                             InspectedDateValue += "<br/>"
                                                         End If
@@ -610,7 +609,7 @@ Partial Class _Default
                                 lblPayWithCoreValue1.Text = PayWithCoreValue
                                 ' The parts row is hidden only when the part list exists but is
                                 ' empty.
-                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfSoltatoWMSWarrantyClaimItemPart.Length = 0 Then
+                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfSoltatoWMSWarrantyClaimItemPart.Length = 0 Then
                                     RowParts.Visible = False
                                 End If
                             End If
@@ -626,35 +625,34 @@ Partial Class _Default
                             lblDALVATIAAuthorizedAmount.Text = "Requested Amount"
 
                         End If
-                        ' Other charges come from the claim item at the same position as the
-                        ' record.
-                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges IsNot Nothing Then
+                        ' Other charges come from the claim's first claim item.
+                        If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges IsNot Nothing Then
                             Dim OtherChargesValue As String = String.Empty
                             Dim OtherDescriptionValue As String = String.Empty
                             Dim DALVATIAAuthorizedAmountValue As String = String.Empty
                             Dim DALVATIAApprovedAmountValue As String = String.Empty
                             Dim ApprovedAmount2Value As String = String.Empty
                             Dim ApprovedAmount2 As String
-                            For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges.Length - 1
-                                OtherChargesValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPChargeType.ToString()) + "<br/>"
-                                OtherDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPDescription.ToString()) + "<br/>"
-                                DALVATIAAuthorizedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPReqAmount.ToString()), 2).ToString() + "<br/>"
-                                Dim da As String = Convert.ToString(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount)
+                            For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges.Length - 1
+                                OtherChargesValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPChargeType.ToString()) + "<br/>"
+                                OtherDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPDescription.ToString()) + "<br/>"
+                                DALVATIAAuthorizedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPReqAmount.ToString()), 2).ToString() + "<br/>"
+                                Dim da As String = Convert.ToString(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount)
                                 ' The DALVATIA approved amount is added only when it is present
                                 ' and non-empty. The column may therefore have fewer lines than
                                 ' there are charges.
-                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount IsNot Nothing Then
-                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount.ToString() <> String.Empty Then
+                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount IsNot Nothing Then
+                                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount.ToString() <> String.Empty Then
                                         DALVATIAApprovedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(da), 2).ToString() + "<br/>"
                                     End If
                                 End If
 
                                 ' When no approved amount is supplied, the requested amount is
                                 ' shown in its place.
-                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPAppAmount IsNot Nothing Then
-                                    ApprovedAmount2 = currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPAppAmount.ToString()), 2).ToString() + "<br/>"
+                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPAppAmount IsNot Nothing Then
+                                    ApprovedAmount2 = currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPAppAmount.ToString()), 2).ToString() + "<br/>"
                                 Else
-                                    ApprovedAmount2 = currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges(j).ENTPReqAmount.ToString()), 2).ToString() + "<br/>"
+                                    ApprovedAmount2 = currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPReqAmount.ToString()), 2).ToString() + "<br/>"
                                 End If
                                 ApprovedAmount2Value += ApprovedAmount2
                             Next
@@ -675,7 +673,7 @@ Partial Class _Default
                                 End If
                                 lblApprovedAmount2Value.Text = ApprovedAmount2Value
                             End If
-                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemOtherCharges.Length = 0 Then
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges.Length = 0 Then
                                 RowOtherCharges.Visible = False
                             End If
                         End If
@@ -686,7 +684,7 @@ Partial Class _Default
                  If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem IsNot Nothing Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimCategory Like "Warranty Claim" Then
                         If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem.Length > 0 Then
-                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor IsNot Nothing Then
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor IsNot Nothing Then
                                 ' Call-center, manual and RFM claims show maximum hours only, so
                                 ' all approved-hours captions and values are hidden.
                                 If objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "MANUAL" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "RFM" Then
@@ -706,13 +704,13 @@ Partial Class _Default
                                 Dim TotalLaborHours1 As Double = 0.0
                                 Dim ApprovedLaborHours1 As Double
                                 Dim TotalApprovedLaborHours1 As Double = 0.0
-                                For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor.Length - 1
-                                    LaborCodeValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPSRTCode.ToString()) + "<br/>"
-                                    LabourDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPDescription.ToString()) + "<br/>"
-                                    ApprovedLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs.ToString() + "<br/>"
-                                    ApprovedLaborHours1 = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs
-                                    TypeLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs.ToString() + "<br/>"
-                                    TotalLaborHours = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs
+                                For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor.Length - 1
+                                    LaborCodeValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPSRTCode.ToString()) + "<br/>"
+                                    LabourDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPDescription.ToString()) + "<br/>"
+                                    ApprovedLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs.ToString() + "<br/>"
+                                    ApprovedLaborHours1 = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs
+                                    TypeLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs.ToString() + "<br/>"
+                                    TotalLaborHours = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs
                                     ' Requested and approved hours are summed across all labor
                                     ' lines. For example, 1.25, 0.5 and 2 give "3.75" after
                                     ' rounding to 2 places.
@@ -727,12 +725,12 @@ Partial Class _Default
                                     If ApprovedLaborHoursValue Is Nothing Then
                                         lblApprovedLaborHoursValue.Text = ApprovedLaborHoursValue
                                     Else
-                                        lblApprovedLaborHoursValue.Text = TotalLaborHours
+                                        lblApprovedLaborHoursValue.Text = ApprovedLaborHoursValue
                                     End If
 
 
                                 Next
-                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(i).ListOfEntpWARClaimItemLabor.Length = 0 Then
+                                If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor.Length = 0 Then
                                     RowLabourCode.Visible = False
                                 End If
                                 lblTotalLaborHoursValue.Text = Math.Round(TotalLaborHours1, 2)
@@ -749,7 +747,7 @@ Partial Class _Default
 
                  'Tab 2c Dallatia Shipped Parts
                 If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment.Length > 0 Then
-                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(i).ListOfEntpWARPartsShipmentLineItem IsNot Nothing Then
+                    If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(0).ListOfEntpWARPartsShipmentLineItem IsNot Nothing Then
                         Dim EattonShippedPartsValue As String = String.Empty
                         Dim EattonShippedDescriptionValue As String = String.Empty
                         Dim QuantityValue As String = String.Empty
