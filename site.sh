@@ -4,7 +4,6 @@ set -euo pipefail
 ROOT=$(cd "$(dirname "$0")" && pwd)
 RUN="$ROOT/.run"
 SITE_PORT=8080 FASTCGI_PORT=9000 STUBS_PORT=8091 SMTP_PORT=8025
-export MONO_IOMAP=all
 
 build() {
     dotnet build "$ROOT/stubs/Stubs.vbproj" -nologo -v q
@@ -26,7 +25,15 @@ start_stubs() {
 }
 
 stop_stubs() {
-    kill "$(cat "$RUN/stubs.pid")" && rm "$RUN/stubs.pid"
+    end "$RUN/stubs.pid"
+}
+
+# Ends the process of a pid file and waits until it is gone.
+end() {
+    local pid
+    pid=$(cat "$1") && rm -f "$1" || return 0
+    kill "$pid" 2>/dev/null || return 0
+    while kill -0 "$pid" 2>/dev/null; do sleep 0.2; done
 }
 
 start() {
@@ -50,10 +57,10 @@ start() {
 
 stop() {
     mkdir -p "$RUN"
-    for pid in "$RUN"/*.pid; do
-        [ -f "$pid" ] && kill "$(cat "$pid")" 2>/dev/null || true
-        rm -f "$pid"
+    for pidfile in "$RUN"/*.pid; do
+        [ -f "$pidfile" ] && end "$pidfile"
     done
+    return 0
 }
 
 test_all() {
