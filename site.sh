@@ -24,6 +24,35 @@ start_stubs() {
     wait_port $STUBS_PORT
 }
 
+# Writes the barcode font's WOFF file out as TrueType, which System.Drawing draws from: the sfnt
+# header, the table directory and the tables, each inflated where WOFF compressed it.
+barcode_font() {
+    mkdir -p "$RUN/fonts"
+    python3 - "$ROOT/src/node_modules/@fontsource/libre-barcode-39/files/libre-barcode-39-latin-400-normal.woff" \
+        "$RUN/fonts/LibreBarcode39.ttf" <<'PY'
+import struct, sys, zlib
+woff = open(sys.argv[1], "rb").read()
+flavor, _, count = struct.unpack_from(">IIH", woff, 4)
+power = 1 << (count.bit_length() - 1)
+header = struct.pack(">IHHHH", flavor, count, power * 16, power.bit_length() - 1, (count - power) * 16)
+directory, tables = b"", b""
+for i in range(count):
+    tag, offset, compressed, length, checksum = struct.unpack_from(">4sIIII", woff, 44 + 20 * i)
+    table = woff[offset:offset + compressed]
+    if compressed < length:
+        table = zlib.decompress(table)
+    directory += struct.pack(">4sIII", tag, checksum, 12 + 16 * count + len(tables), length)
+    tables += table + b"\0" * (-length % 4)
+open(sys.argv[2], "wb").write(header + directory + tables)
+PY
+}
+
+# Fills in a template of host/ as .run/<name>.
+fill() {
+    sed -e "s|@RUN@|$RUN|g" -e "s|@SITE@|$ROOT/src|g" -e "s|@SITE_PORT@|$SITE_PORT|g" \
+        -e "s|@FASTCGI_PORT@|$FASTCGI_PORT|g" "$ROOT/host/$1" > "$RUN/$1"
+}
+
 stop_stubs() {
     end "$RUN/stubs.pid"
 }
@@ -43,10 +72,11 @@ start() {
     start_stubs
     /usr/bin/python3 -m aiosmtpd -n -l "127.0.0.1:$SMTP_PORT" -c aiosmtpd.handlers.Mailbox "$RUN/mail" > "$RUN/smtp.log" 2>&1 &
     echo $! > "$RUN/smtp.pid"
-    fastcgi-mono-server4 "/applications=/:$ROOT/src" "/socket=tcp:127.0.0.1:$FASTCGI_PORT" > "$RUN/fastcgi.log" 2>&1 &
+    barcode_font
+    fill fonts.conf
+    FONTCONFIG_FILE="$RUN/fonts.conf" fastcgi-mono-server4 "/applications=/:$ROOT/src" "/socket=tcp:127.0.0.1:$FASTCGI_PORT" > "$RUN/fastcgi.log" 2>&1 &
     echo $! > "$RUN/fastcgi.pid"
-    sed -e "s|@RUN@|$RUN|g" -e "s|@SITE@|$ROOT/src|g" -e "s|@SITE_PORT@|$SITE_PORT|g" \
-        -e "s|@FASTCGI_PORT@|$FASTCGI_PORT|g" "$ROOT/host/nginx.conf" > "$RUN/nginx.conf"
+    fill nginx.conf
     nginx -c "$RUN/nginx.conf" -p "$RUN" -g "daemon off;" > "$RUN/nginx.log" 2>&1 &
     wait_port $SMTP_PORT
     wait_port $FASTCGI_PORT

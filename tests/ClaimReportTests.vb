@@ -146,7 +146,7 @@ Public Class ClaimReportTests
     Sub PartsDispositionFollowsOrderStatusAndResponsibility()
         Dim dispositions As New Dictionary(Of String, String) From {
             {"CLM1001", "Materials must be returned"}, {"CLM5001", "Materials must be returned"},
-            {"CLM6001", "Save all parts and materials for potential return"}, {"CLM7001", "NA"}}
+            {"CLM6001", "Save all parts and materials for potential return"}, {"GW7001", "NA"}}
         For Each pair In dispositions
             Assert.Equal(pair.Value, Span(Post(Page, "cca_number", pair.Key), "lblPartsDispositionValue"))
         Next
@@ -158,8 +158,8 @@ Public Class ClaimReportTests
         Assert.Contains("File claim to your OEM", Post(Page, "cca_number", "CLM5001"))
         Assert.Contains("currently in an incomplete claim status", Post(Page, "cca_number", "CLM6001"))
         Assert.Contains("Log into the Claim Portal to update communication notes", Post(Page, "cca_number", "ECT3001"))
-        Dim other = Post(Page, "cca_number", "CLM7001")
-        AssertReport(other, "CLM7001")
+        Dim other = Post(Page, "cca_number", "GW7001")
+        AssertReport(other, "GW7001")
         Assert.False(Has(other, "pnlNotes"))
     End Sub
 
