@@ -98,7 +98,7 @@ test_all() {
     trap stop EXIT
     export DALVATIA_URL="http://127.0.0.1:$SITE_PORT/" DALVATIA_MAIL="$RUN/mail" DALVATIA_SITE="$ROOT/src"
     dotnet test "$ROOT/tests/DALVATIA.Tests.vbproj" --filter "Category!=ServiceDown"
-    # The claim service's outage is tested with its stand-in stopped.
+    # The services' outage is tested with their stand-in stopped.
     stop_stubs
     dotnet test "$ROOT/tests/DALVATIA.Tests.vbproj" --no-build --filter "Category=ServiceDown"
 }

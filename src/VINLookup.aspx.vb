@@ -32,8 +32,8 @@ Public Class VINLookup
             DalvatiaVinRequest.VIN = rtwvin
             '****************** DALVATIA VIN History Web Service Test Begin ***********************
             Try
-                ' Any failure here is caught and leaves dalvatiaVinResults as Nothing, which is then
-                ' shown as "No repair information found".
+                ' Any failure here is caught, the client is aborted and the page says the history
+                ' could not be retrieved.
                 DalvatiaVinClient.Open()
                 ' ServicePointManager is process-wide, so this setting affects every later
                 ' outbound connection in the application.
@@ -42,6 +42,9 @@ Public Class VINLookup
                 DalvatiaVinClient.Close()
             Catch ex As Exception
                 Dim strErrMsg As String = ex.Message
+                DalvatiaVinClient.Abort()
+                rtwvinOK = False
+                displayString = displayString + "<tr><td colspan='2' class='subTable collapse'><strong> Repair information could not be retrieved. Please try again later. </strong></td></tr>"
             End Try
             '****************** DALVATIA VINHistory Web Service Test End  ***********************
             If rtwvinOK Then
@@ -136,13 +139,13 @@ Public Class VINLookup
     End Sub
     ''' <summary>
     ''' Removes each listed token in turn; for example "AB#12;3" becomes "AB123". Hyphens and inner
-    ''' spaces are kept, and "%20" is removed before a lone "%".
+    ''' spaces are kept, and the encoded sequences such as "%20" are removed before a lone "%".
     ''' </summary>
     Function StripSpecialChar(ByVal inFileName As String)
         Dim strTemp As String, strTemp2 As String
         Dim str1(26) As String, inti As Integer
         str1(0) = "%20"
-        str1(1) = "%"
+        str1(1) = "%60"
         str1(2) = ";"
         str1(3) = "#"
         str1(4) = "+"
@@ -166,7 +169,7 @@ Public Class VINLookup
         str1(22) = "%22"
         str1(23) = "%27"
         str1(24) = "%7E"
-        str1(25) = "%60"
+        str1(25) = "%"
         str1(26) = "^"
 
         strTemp = inFileName

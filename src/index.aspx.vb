@@ -81,7 +81,7 @@ Partial Class _Default
         Dim cnt As Int32
         Dim badChar(26) As String
         badChar(0) = "%20"
-        badChar(1) = "%"
+        badChar(1) = "%60"
         badChar(2) = ";"
         badChar(3) = "#"
         badChar(4) = "+"
@@ -107,14 +107,14 @@ Partial Class _Default
         badChar(22) = "%22"
         badChar(23) = "%27"
         badChar(24) = "%7E"
-        badChar(25) = "%60"
+        badChar(25) = "%"
         badChar(26) = "^"
 
         inFileNm = inFileName
         For cnt = 0 To 26
-            ' Removal runs in table order, so "%20" goes before the lone "%" does. Otherwise "%"
-            ' would go first and leave "20" behind. Example: "AB%20C(1)" becomes "ABC(1)" and then
-            ' "ABC1". Plain spaces inside the value are kept.
+            ' Removal runs in table order, so "%20" and the other encoded sequences go before the
+            ' lone "%" does. Otherwise "%" would go first and leave "20" behind. Example:
+            ' "AB%20C(1)" becomes "ABC(1)" and then "ABC1". Plain spaces inside the value are kept.
             outFileNm = Replace(inFileNm, badChar(cnt), "")
             inFileNm = outFileNm
         Next
@@ -182,6 +182,7 @@ Partial Class _Default
             objresponse = objService.getClaimConfirmation(request)
             objService.Close()
         Catch ex As Exception
+            objService.Abort()
             ' If the log folder does not exist, writing the log throws from inside this handler.
             ' That exception reaches Page_Load's handler.
             logerrors(ex.Message.ToString())
@@ -233,6 +234,9 @@ Partial Class _Default
                         ' it is not, System.Drawing substitutes a default family and draws plain
                         ' text.
                         objgraphics.DrawString("*" + barcodeNumber + "*", objfont, solidbrushblack, pointf)
+                        objfont.Dispose()
+                        solidbrushblack.Dispose()
+                        solidbrushwhite.Dispose()
                     End Using
                     Using ms As MemoryStream = New MemoryStream()
                         objbitmap.Save(ms, ImageFormat.Png)
@@ -755,8 +759,12 @@ Partial Class _Default
                         Dim MaximumWarrantyTotal2Value As String = String.Empty
                         Dim ReturnValue2 As String = String.Empty
                         ' Every shipment of the record is listed, not just the one checked above.
-                        ' Each line item adds one line to every column.
+                        ' Each line item adds one line to every column; a shipment without a
+                        ' line-item list adds none.
                         For j = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment.Length - 1
+                            If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(j).ListOfEntpWARPartsShipmentLineItem Is Nothing Then
+                                Continue For
+                            End If
                             For k As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(j).ListOfEntpWARPartsShipmentLineItem.Length - 1
                                 EattonShippedPartsValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(j).ListOfEntpWARPartsShipmentLineItem(k).PartNumber.ToString()) + "<br/>"
                                 EattonShippedDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(j).ListOfEntpWARPartsShipmentLineItem(k).PartDescription.ToString()) + "<br/>"

@@ -108,6 +108,7 @@ Public Class ClaimReportTests
             {"lblTypeLaborHoursValue", "1.25<br/>2.5<br/>"}, {"lblTotalLaborHoursValue", "3.75"},
             {"lblDallatiaShippedPartsValue", "SP-55<br/>"}, {"lblDallatiaShippedDescriptionValue", "Replacement clutch kit<br/>"},
             {"lblQuantityValue", "3<br/>"}, {"lblMaximumWarrantyUnitPrice2Value", "0<br/>"}, {"lblReturnValue2", "Y<br/>"}}
+        ' The claim's second shipment has no line-item list and adds no shipped-parts line.
         For Each pair In expected
             Assert.True(pair.Value = Span(html, pair.Key), $"{pair.Key}: expected ""{pair.Value}"", got ""{Span(html, pair.Key)}""")
         Next

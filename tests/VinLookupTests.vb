@@ -39,6 +39,13 @@ Public Class VinLookupTests
         Assert.Matches("<td colspan='2' class='subTable collapse'>.*No repair information found", html)
     End Sub
 
+    <Fact, Trait("Category", "ServiceDown")>
+    Sub UnreachableServiceSaysTheHistoryCouldNotBeRetrieved()
+        Dim html = Post(Page, "vin", "1FTEX1EP5JKA00001")
+        Assert.Matches("<td colspan='2' class='subTable collapse'>.*Repair information could not be retrieved", html)
+        Assert.DoesNotContain("No repair information found", html)
+    End Sub
+
     <Fact>
     Sub EmptyOrFullyStrippedVinShowsNothing()
         For Each vin In {"", "###", Nothing}
