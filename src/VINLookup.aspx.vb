@@ -41,7 +41,6 @@ Public Class VINLookup
                 dalvatiaVinResults = DalvatiaVinClient.getRepairOrderHistory(DalvatiaVinRequest)
                 DalvatiaVinClient.Close()
             Catch ex As Exception
-                Dim strErrMsg As String = ex.Message
                 DalvatiaVinClient.Abort()
                 rtwvinOK = False
                 displayString = displayString + "<tr><td colspan='2' class='subTable collapse'><strong> Repair information could not be retrieved. Please try again later. </strong></td></tr>"
@@ -51,11 +50,10 @@ Public Class VINLookup
                 If dalvatiaVinResults IsNot Nothing Then
                     If dalvatiaVinResults.Length > 0 Then
                         Dim index As Integer = 0
-                        Dim index_2 As Integer = 0
+                        Dim toggleNumber As Integer = 0
                         For index = 0 To dalvatiaVinResults.Length - 1
                             ' Each of these fields must be present in the claim; a missing element
                             ' leaves Nothing, and ToString then throws outside the Try.
-                            Dim claimNum As String = dalvatiaVinResults(index).ClaimNumber.ToString()
                             Dim faileddate As String = dalvatiaVinResults(index).FailureDate.ToString()
                             Dim failedmileage As String = dalvatiaVinResults(index).FailedMileage.ToString()
                             Dim rtwvinclaimDtlClaimNum As String = dalvatiaVinResults(index).ClaimNumber.ToString()
@@ -63,14 +61,13 @@ Public Class VINLookup
                             Dim rtwvinRepairOrder As String = dalvatiaVinResults(index).RepairOrder.ToString()
                             Dim rtwvinSerialClutchNum As String = dalvatiaVinResults(index).SerialClutchBuildDateCode.ToString()
                             Dim rtwvinClutchInstallationNum As String = dalvatiaVinResults(index).ModelClutchInstallation.ToString()
-                            Dim ClaimDetailsList As New List(Of DALVATIA.RepairOrderHistory.EntpWarWarrantyClaimPartClone)
                             ' The name grows on each pass: "commonClass0", "commonClass01",
                             ' "commonClass012". This keeps every claim's part-row class distinct,
                             ' so each toggle opens only its own parts.
-                            strClassName = strClassName + index_2.ToString()
+                            strClassName = strClassName + toggleNumber.ToString()
                             ' Used as the span id, which updateIcon receives to switch that
                             ' button's icon.
-                            selectVINString = index_2.ToString()
+                            selectVINString = toggleNumber.ToString()
                             displayString = displayString + "<table  class='table table-bordered subTable collapse' style='border:0'>"
                             displayString = displayString + "<tr class= 'accordion'>"
                             displayString = displayString + "<td></td><br/>"
@@ -101,15 +98,15 @@ Public Class VINLookup
                             ' With no parts list, or an empty one, the parts table keeps only its
                             ' header row.
                             If dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone IsNot Nothing AndAlso dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone.Length > 0 Then
-                                Dim index_3 As Integer = 0
-                                Dim index_4 As Integer = 0
-                                index_3 = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone.Length
-                                If index_3 = 0 Then
+                                Dim partCount As Integer = 0
+                                Dim partIndex As Integer = 0
+                                partCount = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone.Length
+                                If partCount = 0 Then
                                     displayString = displayString + "<tr><td colspan='2'> No repair information found </td></tr>"
                                 Else
-                                    For index_4 = 0 To index_3 - 1
-                                        Dim rtwvinlinepartname As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(index_4).PartName.ToString()
-                                        Dim rtwvinlinepartdescription As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(index_4).EntpPartDescription.ToString()
+                                    For partIndex = 0 To partCount - 1
+                                        Dim rtwvinlinepartname As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(partIndex).PartName.ToString()
+                                        Dim rtwvinlinepartdescription As String = dalvatiaVinResults(index).ListOfEntpWarWarrantyClaimPartClone(partIndex).EntpPartDescription.ToString()
                                         displayString = displayString + "<tr class='collapse " + strClassName + " '>"
                                         displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinlinepartname) + "</td>"
                                         displayString = displayString + "<td>" + HttpUtility.HtmlEncode(rtwvinlinepartdescription) + "</td>"
@@ -118,7 +115,7 @@ Public Class VINLookup
                                 End If
                             End If
                             displayString = displayString + "</table>"
-                            index_2 += 1
+                            toggleNumber += 1
                         Next
                     Else
                         ' Both empty cases carry subTable collapse, so the message is visible only
@@ -141,47 +138,46 @@ Public Class VINLookup
     ''' Removes each listed token in turn; for example "AB#12;3" becomes "AB123". Hyphens and inner
     ''' spaces are kept, and the encoded sequences such as "%20" are removed before a lone "%".
     ''' </summary>
-    Function StripSpecialChar(ByVal inFileName As String)
-        Dim strTemp As String, strTemp2 As String
-        Dim str1(26) As String, inti As Integer
-        str1(0) = "%20"
-        str1(1) = "%60"
-        str1(2) = ";"
-        str1(3) = "#"
-        str1(4) = "+"
-        str1(5) = "("
-        str1(6) = ")"
-        str1(7) = "&"
-        str1(8) = "$"
-        str1(9) = "@"
-        str1(10) = "!"
-        str1(11) = "*"
-        str1(12) = "<"
-        str1(13) = ">"
-        str1(14) = "?"
-        str1(15) = "/"
-        str1(16) = "|"
-        str1(17) = "\"
-        str1(18) = ","
-        str1(19) = "'"
-        str1(20) = ":"
-        str1(21) = "%2B"
-        str1(22) = "%22"
-        str1(23) = "%27"
-        str1(24) = "%7E"
-        str1(25) = "%"
-        str1(26) = "^"
+    Function StripSpecialChar(ByVal inputValue As String)
+        Dim strippedValue As String
+        Dim badChar(26) As String, cnt As Integer
+        badChar(0) = "%20"
+        badChar(1) = "%60"
+        badChar(2) = ";"
+        badChar(3) = "#"
+        badChar(4) = "+"
+        badChar(5) = "("
+        badChar(6) = ")"
+        badChar(7) = "&"
+        badChar(8) = "$"
+        badChar(9) = "@"
+        badChar(10) = "!"
+        badChar(11) = "*"
+        badChar(12) = "<"
+        badChar(13) = ">"
+        badChar(14) = "?"
+        badChar(15) = "/"
+        badChar(16) = "|"
+        badChar(17) = "\"
+        badChar(18) = ","
+        badChar(19) = "'"
+        badChar(20) = ":"
+        badChar(21) = "%2B"
+        badChar(22) = "%22"
+        badChar(23) = "%27"
+        badChar(24) = "%7E"
+        badChar(25) = "%"
+        badChar(26) = "^"
 
-        strTemp = inFileName
-        For inti = 0 To 26
-            strTemp2 = Replace(strTemp, str1(inti), "")
-            strTemp = strTemp2
+        strippedValue = inputValue
+        For cnt = 0 To 26
+            strippedValue = Replace(strippedValue, badChar(cnt), "")
         Next
-        Return strTemp
+        Return strippedValue
     End Function
     Sub SetInputVariables()
         If (Not IsNothing(Request.Form("vin"))) Then
-            If (Request.Form("vin").ToString.Length > 0) Then
+            If (Request.Form("vin").Length > 0) Then
                 ' The value is uppercased and trimmed before stripping, so characters are removed
                 ' after the trim.
                 rtwvin = StripSpecialChar(Request.Form("vin").ToUpper.Trim)
