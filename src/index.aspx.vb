@@ -44,8 +44,7 @@ Partial Class _Default
                 ' Either a dealer code with a repair order or a claim number is enough. When both
                 ' are posted, all of them go to the service.
                 If dalvatiaOK Or dalvatiaClaim Then
-                    Dim objResponse As New ClaimConfirmationResponse
-                    objResponse = getQueryDetails()
+                    Dim objResponse As ClaimConfirmationResponse = getQueryDetails()
                     ' A null list and an empty list both lead to the error view. A failed service
                     ' call also returns a response with no records.
                     If objResponse.ListOfEntpWarClaimConfirmation IsNot Nothing Then
@@ -65,7 +64,7 @@ Partial Class _Default
                 ' The error view is set up before the email is attempted. SendEmail swallows its
                 ' own failures, so this handler cannot throw again.
                 errorInput()
-                SendEmail(ex.Message.ToString(), ex.StackTrace.ToString())
+                SendEmail(ex.Message, ex.StackTrace)
             End Try
         End If
     End Sub
@@ -75,9 +74,9 @@ Partial Class _Default
     ''' declared without a return type, so it returns Object, which callers assign to String fields.
     ''' Replace is case-sensitive, and callers upper-case the input first.
     ''' </summary>
-    Function StripSpecialChar(ByVal inFileName As String)
+    Function StripSpecialChar(ByVal inputValue As String)
 
-        Dim inFileNm, outFileNm As String
+        Dim strippedValue As String
         Dim cnt As Int32
         Dim badChar(26) As String
         badChar(0) = "%20"
@@ -110,38 +109,37 @@ Partial Class _Default
         badChar(25) = "%"
         badChar(26) = "^"
 
-        inFileNm = inFileName
+        strippedValue = inputValue
         For cnt = 0 To 26
             ' Removal runs in table order, so "%20" and the other encoded sequences go before the
             ' lone "%" does. Otherwise "%" would go first and leave "20" behind. Example:
             ' "AB%20C(1)" becomes "ABC(1)" and then "ABC1". Plain spaces inside the value are kept.
-            outFileNm = Replace(inFileNm, badChar(cnt), "")
-            inFileNm = outFileNm
+            strippedValue = Replace(strippedValue, badChar(cnt), "")
         Next
-        StripSpecialChar = inFileNm
+        StripSpecialChar = strippedValue
     End Function
 
 
     Sub SetInputVariables()
         If Not IsNothing(Request.Form("repair_facility")) Then
-            If Request.Form("repair_facility").ToString() <> String.Empty Then
+            If Request.Form("repair_facility") <> String.Empty Then
                 ' Values are upper-cased and trimmed before stripping. Stripping can therefore
                 ' leave a space that was inside the value.
                 oemDealerCode = StripSpecialChar(Request.Form("repair_facility").ToUpper().Trim())
             End If
         End If
         If Not IsNothing(Request.Form("batch_claim_number")) Then
-            If Request.Form("batch_claim_number").ToString() <> String.Empty Then
+            If Request.Form("batch_claim_number") <> String.Empty Then
                 repairOrder = StripSpecialChar(Request.Form("batch_claim_number").ToUpper().Trim())
             End If
         End If
         If Not IsNothing(Request.Form("cca_number")) Then
-            If Request.Form("cca_number").ToString() <> String.Empty Then
+            If Request.Form("cca_number") <> String.Empty Then
                 dalvatiaConfirmation = StripSpecialChar(Request.Form("cca_number").ToUpper().Trim())
             End If
         End If
         If Not IsNothing(Request.Form("claim_ref")) Then
-            If Request.Form("claim_ref").ToString() <> String.Empty Then
+            If Request.Form("claim_ref") <> String.Empty Then
                 ' If both cca_number and claim_ref are posted, claim_ref wins.
                 dalvatiaConfirmation = StripSpecialChar(Request.Form("claim_ref").ToUpper().Trim())
             End If
@@ -185,8 +183,7 @@ Partial Class _Default
             objService.Abort()
             ' If the log folder does not exist, writing the log throws from inside this handler.
             ' That exception reaches Page_Load's handler.
-            logerrors(ex.Message.ToString())
-            Dim msg As String = ex.Message.ToString()
+            logerrors(ex.Message)
         End Try
         Return objresponse
     End Function
@@ -203,7 +200,7 @@ Partial Class _Default
                     ' Otherwise they are hidden when PaytoCustomer is "N". The flag is recomputed
                     ' for each record.
                     ShowAmount = False
-                ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper().ToString() = "N" Then
+                ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper() = "N" Then
                     ShowAmount = False
                 Else
                     ShowAmount = True
@@ -212,9 +209,7 @@ Partial Class _Default
                     lblENTPClaimNumber.Text = objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimNumber.ToString()
                 End If
                 'Code for Displaying barcode of DALVATIA Claim Number in display
-                Dim msg As String = lblENTPClaimNumber.Text.ToString()
-
-                Dim barcodeNumber As String = msg
+                Dim barcodeNumber As String = lblENTPClaimNumber.Text
 
                 ' The bitmap is 40 pixels wide per character of the claim number and 50 high, so a
                 ' 10-character number gives a 400 x 50 image. An empty claim number gives width 0,
@@ -245,7 +240,7 @@ Partial Class _Default
                         imgClaimBarcode.ImageAlign = ImageAlign.Middle
                         ' The PNG is embedded as a base64 data URI, so no image file or handler is
                         ' needed to serve it.
-                        imgClaimBarcode.ImageUrl = ("data:image/png;base64," + Convert.ToBase64String(info))
+                        imgClaimBarcode.ImageUrl = ("data:image/png;base64," + src)
                     End Using
                 End Using
                 'ENTP OEM Dealer Code
@@ -459,7 +454,7 @@ Partial Class _Default
                     ' missing parts leave bare separators.
                     lblCityStateZip.Text = objResponse.ListOfEntpWarClaimConfirmation(i).ENTPCity.ToString() & " , " & objResponse.ListOfEntpWarClaimConfirmation(i).ENTPState.ToString() & " , " & objResponse.ListOfEntpWarClaimConfirmation(i).ENTPZipCode.ToString()
                 End If
-                'Coutry
+                'Country
                 If objResponse.ListOfEntpWarClaimConfirmation(i).ENTPCountry.ToString() <> String.Empty Then
                     lblCountry.Text = objResponse.ListOfEntpWarClaimConfirmation(i).ENTPCountry.ToString()
                 End If
@@ -620,7 +615,7 @@ Partial Class _Default
                         End If
                  End If
 
-                 'Tab 2a Other Charges
+                 'Other Charges
                  If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem.Length > 0 Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimCategory Like "Warranty Claim" Then
                         If objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "MANUAL" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "RFM" Then
@@ -641,13 +636,13 @@ Partial Class _Default
                                 OtherChargesValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPChargeType.ToString()) + "<br/>"
                                 OtherDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPDescription.ToString()) + "<br/>"
                                 DALVATIAAuthorizedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPReqAmount.ToString()), 2).ToString() + "<br/>"
-                                Dim da As String = Convert.ToString(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount)
+                                Dim dalvatiaApprovedAmount As String = Convert.ToString(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount)
                                 ' The DALVATIA approved amount is added only when it is present
                                 ' and non-empty. The column may therefore have fewer lines than
                                 ' there are charges.
                                 If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount IsNot Nothing Then
                                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemOtherCharges(j).ENTPRTWApprovedAmount.ToString() <> String.Empty Then
-                                        DALVATIAApprovedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(da), 2).ToString() + "<br/>"
+                                        DALVATIAApprovedAmountValue += currencySymbol + " " + Math.Round(Convert.ToDouble(dalvatiaApprovedAmount), 2).ToString() + "<br/>"
                                     End If
                                 End If
 
@@ -668,7 +663,7 @@ Partial Class _Default
                                     ' column prefers the DALVATIA approved amounts. It falls back
                                     ' to the requested amounts only when none were present.
                                     If DALVATIAApprovedAmountValue <> String.Empty Then
-                                        lblDALVATIAAuthorizedAmountValue.Text = DALVATIAApprovedAmountValue.ToString()
+                                        lblDALVATIAAuthorizedAmountValue.Text = DALVATIAApprovedAmountValue
                                     Else
                                         lblDALVATIAAuthorizedAmountValue.Text = DALVATIAAuthorizedAmountValue
                                     End If
@@ -684,7 +679,7 @@ Partial Class _Default
                     End If
                  End If
 
-                 'Tab 2b Labour Hours
+                 'Labour Hours
                  If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem IsNot Nothing Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ClaimCategory Like "Warranty Claim" Then
                         If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem.Length > 0 Then
@@ -692,53 +687,49 @@ Partial Class _Default
                                 ' Call-center, manual and RFM claims show maximum hours only, so
                                 ' all approved-hours captions and values are hidden.
                                 If objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "MANUAL" Or objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "RFM" Then
-                                    lblTypeLaborHours.Text = String.Concat("Maximum Warranty Labor Hours")
+                                    lblTypeLaborHours.Text = "Maximum Warranty Labor Hours"
                                     lblApprovedLaborHours.Visible = False
                                     lblApprovedLaborHoursValue.Visible = False
                                     lblTotalApprovedLaborHours.Visible = False
                                 Else
-                                    lblTypeLaborHours.Text = String.Concat("Requested Labor Hours")
+                                    lblTypeLaborHours.Text = "Requested Labor Hours"
                                 End If
 
                                 Dim LaborCodeValue As String = String.Empty
                                 Dim LabourDescriptionValue As String = String.Empty
                                 Dim TypeLaborHoursValue As String = String.Empty
                                 Dim ApprovedLaborHoursValue As String = String.Empty
-                                Dim TotalLaborHours As Double
-                                Dim TotalLaborHours1 As Double = 0.0
-                                Dim ApprovedLaborHours1 As Double
-                                Dim TotalApprovedLaborHours1 As Double = 0.0
+                                Dim LineLaborHours As Double
+                                Dim TotalLaborHours As Double = 0.0
+                                Dim LineApprovedLaborHours As Double
+                                Dim TotalApprovedLaborHours As Double = 0.0
                                 For j As Integer = 0 To objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor.Length - 1
                                     LaborCodeValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPSRTCode.ToString()) + "<br/>"
                                     LabourDescriptionValue += HttpUtility.HtmlEncode(objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPDescription.ToString()) + "<br/>"
                                     ApprovedLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs.ToString() + "<br/>"
-                                    ApprovedLaborHours1 = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs
+                                    LineApprovedLaborHours = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPApprovedLaborHrs
                                     TypeLaborHoursValue += objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs.ToString() + "<br/>"
-                                    TotalLaborHours = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs
+                                    LineLaborHours = objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor(j).ENTPReqLaborHrs
                                     ' Requested and approved hours are summed across all labor
                                     ' lines. For example, 1.25, 0.5 and 2 give "3.75" after
                                     ' rounding to 2 places.
-                                    TotalLaborHours1 = TotalLaborHours1 + TotalLaborHours
-                                    TotalApprovedLaborHours1 = TotalApprovedLaborHours1 + ApprovedLaborHours1
+                                    TotalLaborHours = TotalLaborHours + LineLaborHours
+                                    TotalApprovedLaborHours = TotalApprovedLaborHours + LineApprovedLaborHours
 
                                     ' These labels are overwritten on every pass, so after the
                                     ' loop they hold the text built from all lines.
                                     lblLaborCodeValue.Text = LaborCodeValue
                                     lblLabourDescriptionValue.Text = LabourDescriptionValue
                                     lblTypeLaborHoursValue.Text = TypeLaborHoursValue
-                                    If ApprovedLaborHoursValue Is Nothing Then
-                                        lblApprovedLaborHoursValue.Text = ApprovedLaborHoursValue
-                                    Else
-                                        lblApprovedLaborHoursValue.Text = ApprovedLaborHoursValue
-                                    End If
+                                    lblApprovedLaborHoursValue.Text = ApprovedLaborHoursValue
 
 
                                 Next
                                 If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfSoltatoWMSWarrantyClaimItem(0).ListOfEntpWARClaimItemLabor.Length = 0 Then
                                     RowLabourCode.Visible = False
                                 End If
-                                lblTotalLaborHoursValue.Text = Math.Round(TotalLaborHours1, 2)
-                                lblTotalApprovedLaborHours.Text = Math.Round(TotalApprovedLaborHours1, 2)
+                                lblTotalLaborHoursValue.Text = Math.Round(TotalLaborHours, 2)
+                                lblTotalApprovedLaborHours.Text = Math.Round(TotalApprovedLaborHours, 2)
                             End If
 
                             ' Requested-hours claims never show the approved-hours total.
@@ -749,7 +740,7 @@ Partial Class _Default
                     End If
                  End If
 
-                 'Tab 2c Dallatia Shipped Parts
+                 'Dallatia Shipped Parts
                 If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment.Length > 0 Then
                     If objResponse.ListOfEntpWarClaimConfirmation(i).ListOfEntpWARPartsShipment(0).ListOfEntpWARPartsShipmentLineItem IsNot Nothing Then
                         Dim EattonShippedPartsValue As String = String.Empty
@@ -808,16 +799,16 @@ Partial Class _Default
                         notes += "Contact DALVATIA at 1-800-555-0100 or:"
                         notes += "<ul style=""margin-top:0px;""><li>Chat at <a target=""_blank"" href=""http://www.warrantysupport.example/CustomerSupport/Warranty/"">http://www.warrantysupport.example/CustomerSupport/Warranty/</a></li>"
                         notes += "<li>Email at <a target=""_blank"" href=""http://www.warrantysupport.example/CustomerSupport/ContactUs/index.htm"">http://www.warrantysupport.example/CustomerSupport/ContactUs/index.htm</a></li></ul>"
-                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "DRAFT" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "UPDATE REQUIRED" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper().ToString() = "Y" Then
+                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "DRAFT" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "UPDATE REQUIRED" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper() = "Y" Then
                         notes += "When directed by DALVATIA to file a DALVATIA claim, please log into Claim Portal to attach, email or fax your Repair Order (RO) / Invoice requesting payment for parts and labor."
                         notes += "<br /><span style=""color:red;"">( Note: Our system will not accept a file greater than 5 MB. You may have to send multiple smaller emails)</span>"
                         notes += "<br />Email <a href=""mailto:warrantyclaims@warrantysupport.example?"">warrantyclaims@warrantysupport.example</a> or Fax (555) 555-0199<br />"
                         notes += "** If parts or labor are requested or invoiced in addition to the DALVATIA authorization, the repair facility MUST call DALVATIA at 1-800-555-0100 for additional approval.<br />"
                         notes += "** Parts returns - when parts are requested for return, follow Service Bulletin TMIB0129 for detailed address, carrier and shipment instructions.  Include a copy of DALVATIA claim with parts returned."
-                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "DRAFT" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "UPDATE REQUIRED" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper().ToString() = "N" Then
+                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "CALL CENTER" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "DRAFT" And objResponse.ListOfEntpWarClaimConfirmation(i).ClaimStatus.ToUpper() <> "UPDATE REQUIRED" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper() = "N" Then
                         notes += "File claim to your OEM and reference the DALVATIA pre-approved claim number within the OEM claim text.</br>"
                         notes += "If DALVATIA requests parts be returned, return parts per your OEM instructions."
-                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "MANUAL" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper().ToString() = "Y" Then
+                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "MANUAL" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper() = "Y" Then
                         notes += "1. Get claim worksheet here - <a target=""_blank"" href=""http://www.warrantysupport.example/CustomerSupport/Warranty/ClaimProcedures/index.htm"">http://www.warrantysupport.example/CustomerSupport/Warranty/ClaimProcedures/index.htm</a></br>"
                         notes += "2. Complete all fields on claim worksheet to prevent delay in claim processing.</br>"
                         notes += "3. Utilize ""Email Form"" button in claim worksheet to email request for payment.</br>"
@@ -826,7 +817,7 @@ Partial Class _Default
                         notes += "<span style=""color:red;"">( Note: Our system will not accept a file greater than 5 MB. You may have to send multiple smaller emails)</span></br>"
                         notes += "** Parts returns - when parts are requested for return, follow Service Bulletin TMIB0129 for detailed address, carrier and shipment instructions.  Include a copy of the completed Warranty Direct Claim form with parts returned.</br>"
                         notes += "** For questions about your Warranty Direct Claim or Pre-Authorized Warranty Repair Guidelines (RWRG) Claim, Email <a href=""mailto:directclaims@warrantysupport.example?"">directclaims@warrantysupport.example</a>"
-                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "PORTAL" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper().ToString() = "Y" Then
+                    ElseIf objResponse.ListOfEntpWarClaimConfirmation(i).ENTPClaimSource.ToUpper() = "PORTAL" And objResponse.ListOfEntpWarClaimConfirmation(i).PaytoCustomer.ToUpper() = "Y" Then
                         notes += "Log into the Claim Portal for claim status and communication notes.</br>"
                         notes += "** Payment information - print claim confirmation from portal view.</br>"
                         notes += "** Parts returns - when parts are requested for return, follow Service Bulletin TMIB0129 for detailed address, carrier and shipment instructions.  Include a copy of portal claim with parts returned.</br>"
@@ -846,7 +837,7 @@ Partial Class _Default
         End If
 
     End Sub
-    Public Function formatPhoneNumber(ByRef phoneNumber As [String]) As [String]
+    Public Function formatPhoneNumber(ByRef phoneNumber As String) As String
         ' Expects at least 10 characters. For example, "1234567890" becomes "(123) 456-7890".
         ' Characters after the tenth are dropped. A shorter value throws
         ' ArgumentOutOfRangeException, which Page_Load turns into the error view.
@@ -876,7 +867,7 @@ Partial Class _Default
         ' The parameter is ByRef, so the caller's variable is trimmed too.
         currencyCode = currencyCode.Trim()
         Dim path As String = Server.MapPath("~/Includes/Currency.xml")
-        Dim filterExpression As String = "code=" + "'" + currencyCode + "'"
+        Dim filterExpression As String = "code='" + currencyCode + "'"
         Dim ds As New DataSet()
         ds.ReadXml(path)
         ' In the function call, I am passing a string for row filter to the Select function of DataRowCollection - Tables[0] is the table that contains the data you need.
@@ -901,19 +892,19 @@ Partial Class _Default
     Public Sub logerrors([error] As String)
         Dim fileName As String = System.IO.Path.GetFileName(Request.Path)
         Dim logstring As String = "Log_" & DateTime.Now.ToString("dd-MM-yyyy") & ".txt"
-        Dim path As String = Server.MapPath(Convert.ToString("~/logfiles/") & logstring)
+        Dim path As String = Server.MapPath("~/logfiles/" & logstring)
 
         If File.Exists(path) Then
             Using w As StreamWriter = New StreamWriter(path, True)
                 w.WriteLine("-------------------START-------------" & DateTime.Now)
-                w.WriteLine((Convert.ToString("Page :") & fileName))
+                w.WriteLine("Page :" & fileName)
                 w.WriteLine([error])
                 w.WriteLine("-------------------END-------------" & DateTime.Now)
             End Using
         Else
             Dim sw As StreamWriter = File.CreateText(path)
             sw.WriteLine("-------------------START-------------" & DateTime.Now)
-            sw.WriteLine((Convert.ToString("Page :") & fileName))
+            sw.WriteLine("Page :" & fileName)
             sw.WriteLine([error])
             sw.WriteLine("-------------------END-------------" & DateTime.Now)
             sw.Close()
@@ -928,7 +919,6 @@ Partial Class _Default
         Try
             Dim mailobj As New SmtpClient()
             Dim mymail As New MailMessage()
-            mymail = New MailMessage()
             mymail.IsBodyHtml = True
             mymail.From = New MailAddress(ConfigurationManager.AppSettings("EmailFrom"))
             mymail.[To].Add(ConfigurationManager.AppSettings("EmailTo1"))
@@ -938,9 +928,7 @@ Partial Class _Default
 
             ' The body is HTML, so the line break between message and stack trace is a "<br/>"
             ' tag.
-            mymail.Body = ("Error Message : " _
-                            + ([error] + ("<br/> Stack Trace : " _
-                            + trace)))
+            mymail.Body = "Error Message : " + [error] + "<br/> Stack Trace : " + trace
             mailobj.Host = ConfigurationManager.AppSettings("Host")
             mailobj.Send(mymail)
         Catch ex As Exception
